@@ -9,9 +9,7 @@ Public Class Form1
 
     Private Sub CompressBlanks_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblCompressBlanks.Click
         Dim newText As String = String.Empty
-        ' Splitting on CR alone leaves each LF at the head of the next piece, where \s+ takes it
-        ' into the collapsed run.
-        Dim lines() As String = TextBox.Text.Split(ChrW(13))
+        Dim lines() As String = TextBox.Lines
         For iLine As Integer = 0 To lines.Length - 1
             If iLine > 0 Then newText += ChrW(13) + ChrW(10)
             newText += System.Text.RegularExpressions.Regex.Replace(lines(iLine), "\s+", " ")
@@ -21,11 +19,9 @@ Public Class Form1
 
     Private Sub LRTrim_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblLRTrim.Click
         Dim newText As String = String.Empty
-        Dim lines() As String = TextBox.Text.Split(ChrW(13))
+        Dim lines() As String = TextBox.Lines
         For iLine As Integer = 0 To lines.Length - 1
             If iLine > 0 Then newText += ChrW(13) + ChrW(10)
-            ' Trim also strips the leading LF left by the CR split, so the CR LF added above is
-            ' the only line break.
             newText += lines(iLine).Trim
         Next
         Store(newText)
@@ -51,7 +47,7 @@ Public Class Form1
 
     Private Sub OneLine_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl1Line.Click
         Dim newText As String = String.Empty
-        Dim lines() As String = TextBox.Text.Split(ChrW(13))
+        Dim lines() As String = TextBox.Lines
         Dim fieldSeparator As String = ChrW(32)
         ' The separator box is visible only under the alternate-separator option. The menu
         ' handlers keep that option and the quoted one exclusive, so at most one branch can apply.
@@ -69,20 +65,17 @@ Public Class Form1
                 newText += lines(iLine)
             End If
         Next
-        ' The CR and LF left by the split are removed only after joining. For example, "a", "b" in
-        ' quoted mode becomes 'a', 'b'.
-        newText = newText.Replace(ChrW(10), "")
-        newText = newText.Replace(ChrW(13), "")
+        ' For example, "a", "b" in quoted mode becomes 'a', 'b'.
         If QuotedAndCommaSeparated Then newText = "'" + newText + "'"
         Store(newText)
     End Sub
 
     Private Sub lblRemoveBlankLines_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblRemoveBlankLines.Click
         Dim newText As String = String.Empty
-        Dim lines() As String = TextBox.Text.Split(ChrW(13))
+        Dim lines() As String = TextBox.Lines
         For iLine As Integer = 0 To lines.Length - 1
-            ' A line is kept only if it has a non-whitespace character, so a piece holding only
-            ' spaces or the leftover LF counts as blank.
+            ' A line is kept only if it has a non-whitespace character, so a line holding only
+            ' spaces counts as blank.
             If Regex.Match(lines(iLine), "\S").Success Then
                 If newText.Length Then newText += ChrW(13) + ChrW(10)
                 newText += lines(iLine)
@@ -94,7 +87,7 @@ Public Class Form1
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
         Dim newText As String = String.Empty
         Dim bx As String = tbSelect.Text.Trim
-        Dim lines() As String = TextBox.Text.Split(ChrW(13))
+        Dim lines() As String = TextBox.Lines
         For iLine As Integer = 0 To lines.Length - 1
             ' The filter text is a regular expression, not a literal. Characters such as . or (
             ' keep their regex meaning.
@@ -114,9 +107,7 @@ Public Class Form1
     Private Sub lblSort_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSort.Click
         Dim newText As String = String.Empty
         Dim bx As String = tbSelect.Text.Trim
-        ' LFs are removed before splitting so that no piece begins with one, which would otherwise
-        ' affect where it sorts.
-        Dim lines() As String = TextBox.Text.Replace(ChrW(10), "").Split(ChrW(13))
+        Dim lines() As String = TextBox.Lines
         Array.Sort(Of String)(lines)
         newText = Join(lines, ChrW(13) + ChrW(10))
         Store(newText)
@@ -133,7 +124,7 @@ Public Class Form1
     Private Sub lblReverse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblReverse.Click
         Dim newText As String = String.Empty
         Dim bx As String = tbSelect.Text.Trim
-        Dim lines() As String = TextBox.Text.Split(ChrW(13))
+        Dim lines() As String = TextBox.Lines
         Array.Reverse(lines)
         newText = Join(lines, ChrW(13) + ChrW(10))
         Store(newText)
@@ -182,7 +173,7 @@ Public Class Form1
             Else
                 nField = 0 ' the left-most field is 0 based
             End If
-            Dim lines() As String = TextBox.Text.Split(ChrW(13))
+            Dim lines() As String = TextBox.Lines
             For iLine = 0 To lines.Length - 1 ' foreach line
                 If iLine > 0 Then newText += ChrW(13) + ChrW(10)
                 ' Normalize spaces between fields and trim both ends 
