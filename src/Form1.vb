@@ -88,6 +88,13 @@ Public Class Form1
         Dim newText As String = String.Empty
         Dim bx As String = tbSelect.Text.Trim
         Dim lines() As String = TextBox.Lines
+        ' A pattern that does not parse, such as "f(x", is reported and the text is kept.
+        Try
+            Regex.Match(String.Empty, bx)
+        Catch ex As ArgumentException
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, PkgName)
+            Exit Sub
+        End Try
         For iLine As Integer = 0 To lines.Length - 1
             ' The filter text is a regular expression, not a literal. Characters such as . or (
             ' keep their regex meaning.
@@ -411,7 +418,7 @@ Public Class Form1
                 ' whole on its own line.
                 If _twriter.Length = 0 Then
                     _twriter = mword.Value
-                ElseIf _twriter.Length + ChrW(32).ToString.Length + mword.Value.Length >= nCharsPerLine - 1 Then
+                ElseIf _twriter.Length + ChrW(32).ToString.Length + mword.Value.Length > nCharsPerLine Then
                     If _lwriter.Length > 0 Then _lwriter += ChrW(13) + ChrW(10)
                     _lwriter += _twriter
                     _twriter = mword.Value

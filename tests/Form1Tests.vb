@@ -27,7 +27,8 @@ Public Class Form1Tests
     End Sub
 
     ''' <summary>
-    ''' Answers the next file dialog: types the path in its file-name box and presses the button.
+    ''' Answers the next dialog: types the path in its file-name box, if it has one, and presses the
+    ''' button.
     ''' </summary>
     Private Shared Sub AnswerDialog(ByVal path As String, ByVal button As String)
         Dim t As New Timer()
@@ -294,6 +295,11 @@ Public Class Form1Tests
             f.tbSelect.Text = "x.z"
             f.btnSelect.PerformClick()
             Assert.Equal("a xyz" + CrLf + "x.z", f.TextBox.Text)
+            f.tbSelect.Text = "(x.z"
+            AnswerDialog(String.Empty, "OK")
+            f.btnSelect.PerformClick()
+            Assert.Equal("a xyz" + CrLf + "x.z", f.TextBox.Text)
+            Assert.Equal("(x.z", f.tbSelect.Text)
         End Using
     End Sub
 
