@@ -41,7 +41,7 @@ Public Class Form1
         Store(TextBox.Text.ToLower)
     End Sub
 
-    Private Sub mnuToUpper_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblToUpper.Click
+    Private Sub ToUpper_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblToUpper.Click
         Store(TextBox.Text.ToUpper)
     End Sub
 
@@ -108,7 +108,7 @@ Public Class Form1
         tbSelect.Clear()
     End Sub
 
-    Private Sub tbSelect_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSelect.TextChanged
+    Private Sub tbSelect_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSelect.TextChanged
         btnSelect.Visible = tbSelect.Text.Trim.Length > 0
     End Sub
     Private Sub lblSort_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSort.Click
@@ -142,7 +142,7 @@ Public Class Form1
     ''' filter text. If the selection is all whitespace, the match is empty, the selection collapses
     ''' and the filter box is hidden.
     ''' </summary>
-    Private Sub TextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox.DoubleClick
+    Private Sub TextBox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox.DoubleClick
         Dim _selectionStarts As Integer = TextBox.SelectionStart
         Dim _selectionLength As Integer = TextBox.SelectionLength
         Dim mWord As Match = Nothing
@@ -272,7 +272,7 @@ Public Class Form1
         Me.Instructions = System.Windows.Forms.Application.StartupPath + "\" + Me.Instructions
     End Sub
 
-    Private Sub mnu_FileOpen(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFileOpen.Click
+    Private Sub mnuFileOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFileOpen.Click
         Dim ofd As New OpenFileDialog()
         Dim oline As String
         Dim newText As String = String.Empty
@@ -304,20 +304,20 @@ Public Class Form1
 
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewInstructionsManual.Click
+    Private Sub ViewInstructionsManual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewInstructionsManual.Click
         System.Diagnostics.Process.Start(Instructions)
     End Sub
     Private Sub mnuWrapLongLines_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWrapLongLines.Click
-        Me.WrapWrongLines(True)
+        Me.WrapLongLines(True)
     End Sub
 
     Private Sub mnuUnwrapLongLines_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnwrapLongLines.Click
-        Me.WrapWrongLines(False)
+        Me.WrapLongLines(False)
     End Sub
     ''' <summary>
     ''' Yes and No act as a radio pair, and only the display wrap changes, not the text.
     ''' </summary>
-    Private Sub WrapWrongLines(ByVal Wrap As Boolean)
+    Private Sub WrapLongLines(ByVal Wrap As Boolean)
         Me.mnuWrapLongLines.Checked = Wrap
         Me.mnuUnwrapLongLines.Checked = Not Wrap
         TextBox.WordWrap = Wrap
