@@ -113,7 +113,6 @@ Public Class Form1
     End Sub
     Private Sub lblSort_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSort.Click
         Dim newText As String = String.Empty
-        Dim bx As String = tbSelect.Text.Trim
         Dim lines() As String = TextBox.Lines
         Array.Sort(Of String)(lines)
         newText = Join(lines, ChrW(13) + ChrW(10))
@@ -130,7 +129,6 @@ Public Class Form1
 
     Private Sub lblReverse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblReverse.Click
         Dim newText As String = String.Empty
-        Dim bx As String = tbSelect.Text.Trim
         Dim lines() As String = TextBox.Lines
         Array.Reverse(lines)
         newText = Join(lines, ChrW(13) + ChrW(10))
@@ -143,8 +141,6 @@ Public Class Form1
     ''' and the filter box is hidden.
     ''' </summary>
     Private Sub TextBox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox.DoubleClick
-        Dim _selectionStarts As Integer = TextBox.SelectionStart
-        Dim _selectionLength As Integer = TextBox.SelectionLength
         Dim mWord As Match = Nothing
         If TextBox.SelectionLength > 0 Then
             mWord = Regex.Match(TextBox.SelectedText, "\S+")
@@ -159,7 +155,6 @@ Public Class Form1
     Private Sub lblPunt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblPunt.Click
         Dim iLine As Integer, nField As Integer
         Dim leftfields As String
-        Dim line As String
         Dim fields() As String
         Dim newText As String = String.Empty
 
@@ -197,10 +192,8 @@ Public Class Form1
     ''' whitespace. For example, "alpha beta " gives 2.
     ''' </summary>
     Private Function NFields(ByVal sometext As String) As Integer
-        Dim _s As String
         If Regex.Match(sometext, "\S").Success Then
-            _s = Regex.Replace(sometext, "\s+", " ").Trim
-            NFields = _s.Split(ChrW(32)).Length
+            NFields = Regex.Replace(sometext, "\s+", " ").Trim.Split(ChrW(32)).Length
         Else
             NFields = 0
         End If
