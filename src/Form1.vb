@@ -360,8 +360,8 @@ Public Class Form1
         ' With empty text the loop does not run and the box ends up empty.
         Dim iLine As Integer, LastLine As Integer = TextBox.Lines.GetUpperBound(0)
         Dim line As String
-        Dim _twriter As String = String.Empty
-        Dim _lwriter As String = String.Empty
+        Dim lineText As String = String.Empty
+        Dim newText As String = String.Empty
         Dim mword As Match
         Dim wordCount As Integer = 0
 
@@ -372,15 +372,15 @@ Public Class Form1
             line = TextBox.Lines(iLine)
             mword = Regex.Match(line, "\S+")
             While mword.Success
-                If _twriter.Length > 0 Then _twriter += ChrW(32)
-                _twriter += mword.Value
+                If lineText.Length > 0 Then lineText += ChrW(32)
+                lineText += mword.Value
                 ' The count carries across input lines, so words flow together. For example, 20
                 ' words at 8 per line give lines of 8, 8 and 4.
                 wordCount += 1
                 If wordCount = nWordsPerLine Then
-                    If _lwriter.Length > 0 Then _lwriter += ChrW(13) + ChrW(10)
-                    _lwriter += _twriter
-                    _twriter = String.Empty
+                    If newText.Length > 0 Then newText += ChrW(13) + ChrW(10)
+                    newText += lineText
+                    lineText = String.Empty
                     wordCount = 0
                 End If
                 line = line.Substring(mword.Index + mword.Length)
@@ -388,18 +388,18 @@ Public Class Form1
             End While
         Next
         ' Writes out the last partial group.
-        If _twriter.Length Then
-            If _lwriter.Length > 0 Then _lwriter += ChrW(13) + ChrW(10)
-            _lwriter += _twriter
+        If lineText.Length Then
+            If newText.Length > 0 Then newText += ChrW(13) + ChrW(10)
+            newText += lineText
         End If
-        TextBox.Text = _lwriter
+        TextBox.Text = newText
     End Sub
 
     Private Sub RegroupNCharactersPerLine(ByVal nCharsPerLine As Integer)
         Dim iLine As Integer, LastLine As Integer = TextBox.Lines.GetUpperBound(0)
         Dim line As String
-        Dim _twriter As String = String.Empty
-        Dim _lwriter As String = String.Empty
+        Dim lineText As String = String.Empty
+        Dim newText As String = String.Empty
         Dim mword As Match
 
         Store(TextBox.Text)
@@ -409,24 +409,24 @@ Public Class Form1
             While mword.Success
                 ' The first word on a line is always taken, so a word longer than the limit stays
                 ' whole on its own line.
-                If _twriter.Length = 0 Then
-                    _twriter = mword.Value
-                ElseIf _twriter.Length + ChrW(32).ToString.Length + mword.Value.Length > nCharsPerLine Then
-                    If _lwriter.Length > 0 Then _lwriter += ChrW(13) + ChrW(10)
-                    _lwriter += _twriter
-                    _twriter = mword.Value
+                If lineText.Length = 0 Then
+                    lineText = mword.Value
+                ElseIf lineText.Length + ChrW(32).ToString.Length + mword.Value.Length > nCharsPerLine Then
+                    If newText.Length > 0 Then newText += ChrW(13) + ChrW(10)
+                    newText += lineText
+                    lineText = mword.Value
                 Else
-                    _twriter += ChrW(32) + mword.Value
+                    lineText += ChrW(32) + mword.Value
                 End If
                 line = line.Substring(mword.Index + mword.Length)
                 mword = Regex.Match(line, "\S+")
             End While
         Next
-        If _twriter.Length Then
-            If _lwriter.Length > 0 Then _lwriter += ChrW(13) + ChrW(10)
-            _lwriter += _twriter
+        If lineText.Length Then
+            If newText.Length > 0 Then newText += ChrW(13) + ChrW(10)
+            newText += lineText
         End If
-        TextBox.Text = _lwriter
+        TextBox.Text = newText
     End Sub
 
 
